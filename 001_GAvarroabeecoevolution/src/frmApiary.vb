@@ -1,0 +1,216 @@
+Option Explicit
+
+Imports VB = Microsoft.VisualBasic
+Imports System.IO
+Imports System.Data.OleDb
+Imports System.Math
+Imports System.Xml.XPath
+Imports System.Windows.Forms.DataVisualization.Charting
+Imports System.ComponentModel
+Imports System.Threading
+
+Imports Bratemex._Functions
+Imports Bratemex.MyFiles
+
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class frmApiary
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        ' Base cleanup sits in Finally so the form's own handle is released even when disposing
+        ' the component list throws.
+        Try
+            ' disposing is False on the finalizer path, where other managed objects must not be
+            ' touched; components stays Nothing when the designer registered no component in it.
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents rbSelectByDailyMiteDrop As System.Windows.Forms.RadioButton
+    Friend WithEvents rbSelectByFittness As System.Windows.Forms.RadioButton
+    Friend WithEvents ChbTreatment3 As System.Windows.Forms.CheckBox
+    Friend WithEvents ChbTreatment2 As System.Windows.Forms.CheckBox
+    Friend WithEvents ChbTreatment1 As System.Windows.Forms.CheckBox
+    Friend WithEvents ChbTreatment0 As System.Windows.Forms.CheckBox
+    Friend WithEvents rbSelectNoSelection As System.Windows.Forms.RadioButton
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents rbMatingControlled As System.Windows.Forms.RadioButton
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents MnuItemFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveAsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Start_StopToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents rbSelectByTimeWithoutTreatment As System.Windows.Forms.RadioButton
+    Friend WithEvents rbSelectByTreatmentDateAndDailyMiteDrop As System.Windows.Forms.RadioButton
+    Friend WithEvents rbMatingOutsideApiary As System.Windows.Forms.RadioButton
+    Friend WithEvents rbMatingWithinApiary As System.Windows.Forms.RadioButton
+    Friend WithEvents rbSelectByDailyMiteDropGrowRate As System.Windows.Forms.RadioButton
+    Friend WithEvents rbMatingInbreedingSister_Brother As System.Windows.Forms.RadioButton
+    Friend WithEvents txtMitesInitialNoRandomize As Bratemex.MyControls.TextBox
+    Friend WithEvents gbColoniesAround As System.Windows.Forms.GroupBox
+    Friend WithEvents btnColoniesAroundFind As System.Windows.Forms.Button
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents txtColoniesAroundFile As Bratemex.MyControls.TextBox
+    Friend WithEvents txtColoniesAroundNoOf As Bratemex.MyControls.TextBox
+    Friend WithEvents txtHorTransmissionAround As Bratemex.MyControls.TextBox
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents txtLethalNoOfMitesAround As Bratemex.MyControls.TextBox
+    Friend WithEvents txtGroomingAround As Bratemex.MyControls.TextBox
+    Friend WithEvents txtPathogenityAround As Bratemex.MyControls.TextBox
+    Friend WithEvents txtReproductiveRateAround As Bratemex.MyControls.TextBox
+    Friend WithEvents txtMiteReproductiveCyclesAround As Bratemex.MyControls.TextBox
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents txtMitesSeazonalAver As Bratemex.MyControls.TextBox
+    Friend WithEvents txtMitesSeazonalAround As Bratemex.MyControls.TextBox
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents btnClear As System.Windows.Forms.Button
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents txtSwarmsRandomize As Bratemex.MyControls.TextBox
+    Friend WithEvents txtColonyReprodAverInput As Bratemex.MyControls.TextBox
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents rbMakingSplits As System.Windows.Forms.RadioButton
+    Friend WithEvents rbSwarming As System.Windows.Forms.RadioButton
+    Friend WithEvents txtColonyReprodAver As Bratemex.MyControls.TextBox
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents rbClearMitesinSwarms As System.Windows.Forms.RadioButton
+    ''' <summary>
+    ''' PowerPacks line shapes draw only inside a ShapeContainer, so LineShape1 to LineShape5 must
+    ''' stay children of this container.
+    ''' </summary>
+    Friend WithEvents ShapeContainer1 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents LineShape4 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape3 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape2 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape1 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents UsersGuideToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents txtNoOfSwarmsAround As Bratemex.MyControls.TextBox
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents LineShape5 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+
+    ''' <summary>
+    ''' Module-level constant, so changing it affects every use in this class at once.
+    ''' </summary>
+    Const NoKroku As Integer = 10000
+    ''' <summary>
+    ''' Public, so code outside this form reads this value too and a change here reaches it as well.
+    ''' </summary>
+    Public Const krok As Integer = 21
+
+    Private MiteGen As Integer
+    Private ColonyGen As Integer
+
+    Public shortFileName As String
+    Public FileImgDirectory As DirectoryInfo
+
+    'promenne co jsou pouzity v search of colonies around, definovane tu , aby mohli byt vraceny funkci
+    Dim droneAround As BeeGenome
+    Dim miteAround As miteGenom
+    Dim horTransmissionSumAround As Double
+
+    ''' <summary>
+    ''' A Date field starts at Date.MinValue (midnight, 1 January of year 1) until set.
+    ''' </summary>
+    Public time As Date
+    ''' <summary>
+    ''' Starts at 0 until assigned; any division by this value before then divides by zero.
+    ''' </summary>
+    Public InitialNoOfColonies As Integer
+    Public krokNo As Integer 'pocet kroku od pocatku GA, po kazdem kroku se krokNo zvysi, tedy neni resetovano pri posunu na dalsi generaci
+
+
+    Dim NoOfDeadColonies As Integer
+    ''' <summary>
+    ''' The colon puts two separate declarations on one line; each is its own Integer field and
+    ''' starts at 0.
+    ''' </summary>
+    Dim DyingColoniesPerKrokDueMites As Integer : Dim SumOfDiedColoniesDueMites As Integer
+    Dim DyingColoniesPerKrokDueHungry As Integer : Dim SumOfDiedColoniesDueHungry As Integer
+
+    Dim CSVFileName As String
+
+
+    Private SelectBy1 As SelectBy
+    Private Mating1 As Mating
+
+    'deklarace polí
+    ''' <summary>
+    ''' Arrays declared without bounds are Nothing until ReDim or an assignment gives them storage,
+    ''' so indexing one earlier throws NullReferenceException.
+    ''' </summary>
+    Dim arrColonies() As Integer
+    Dim arrMitesAver() As Double
+    Dim arrLethalNoOfMitesAver() As Double
+    Dim arrHorTransmissionAver() As Double
+    Dim arrGroomingAver() As Double
+    Dim arrNoOfSwarmsAver() As Double
+    ''' <summary>
+    ''' Unlike the other average arrays this one holds Integer, so any fractional average stored
+    ''' here loses its fraction.
+    ''' </summary>
+    Dim arrDaily_mite_dropAver() As Integer
+    Dim arrReproductiveRateAver() As Double
+    Dim arrPathogenityAver() As Double
+    Dim arrReproductiveCyclesAver() As Double
+
+    'promenne chartu
+    'seria colonies
+    ''' <summary>
+    ''' Series fields start as Nothing; a series must be created and added to a chart before points
+    ''' are added to it.
+    ''' </summary>
+    Dim serReproductiveRate_Colony As System.Windows.Forms.DataVisualization.Charting.Series
+    Dim serMiteReproductiveCycles_Colony As System.Windows.Forms.DataVisualization.Charting.Series
+    Dim serPathogenity_Colony As System.Windows.Forms.DataVisualization.Charting.Series
+    Dim serLethalNoOfMites_Colony As System.Windows.Forms.DataVisualization.Charting.Series
+    Dim serGrooming_Colony As System.Windows.Forms.DataVisualization.Charting.Series
+    Dim serHorTransmission_Colony As System.Windows.Forms.DataVisualization.Charting.Series
+    Dim serHealth_Colony As System.Windows.Forms.DataVisualization.Charting.Series
+    Dim serDaily_mite_drop_Colony As System.Windows.Forms.DataVisualization.Charting.Series
+
+    'seria time
+    Dim serMitesAverSeazonalTime As System.Windows.Forms.DataVisualization.Charting.Series
+    Dim serReproductiveRateTime As System.Windows.Forms.DataVisualization.Charting.Series
+    Dim serReproductiveCyclesTime As System.Windows.Forms.DataVisualization.Charting.Series
+    Dim serPathogenityTime As System.Windows.Forms.DataVisualization.Charting.Series
+    Dim serColoniesTime As System.Windows.Forms.DataVisualization.Charting.Series
+    Dim serColoniesTime2 As System.Windows.Forms.DataVisualization.Charting.Series
+
+    Dim serLethalNoOfMitesTime As System.Windows.Forms.DataVisualization.Charting.Series
+    Dim serGroomingTime As System.Windows.Forms.DataVisualization.Charting.Series
+    Dim serHorTransmissionTime As System.Windows.Forms.DataVisualization.Charting.Series
+    Dim serNoOfSwarmsTime As System.Windows.Forms.DataVisualization.Charting.Series
+    Dim serPathogenityRelativeTime As System.Windows.Forms.DataVisualization.Charting.Series
+    Dim serReproductiveRateRelativeTime As System.Windows.Forms.DataVisualization.Charting.Series
+    Dim serReproductiveCyclesRelativeTime As System.Windows.Forms.DataVisualization.Charting.Series
+    Dim serLethalNoOfMitesRelativeTime As System.Windows.Forms.DataVisualization.Charting.Series
+    Dim serGroomingRelativeTime As System.Windows.Forms.DataVisualization.Charting.Series
+    Dim serHorTransmissionRelativeTime As System.Windows.Forms.DataVisualization.Charting.Series
+    Dim serDaily_mite_dropTime As System.Windows.Forms.DataVisualization.Charting.Series
+
+    Private _IsSaved As Boolean
+    ''' <summary>
+    ''' Nothing until a FileInfo is assigned, so members such as FullName must not be read before
+    ''' that.
+    ''' </summary>
+    Private _file As FileInfo
+
+
+End Class
