@@ -166,7 +166,7 @@ Public Class Colony
 
     Public ReadOnly Property Daily_mite_dropPerTreatmentInterval(ByVal time As Date) As Double
         Get
-            Daily_mite_dropPerTreatmentInterval = _MiteDrop / 21 / Queen.Broodcells(time)
+            Daily_mite_dropPerTreatmentInterval = _MiteDrop / 21 / Broodcells(time)
         End Get
     End Property
 

@@ -198,8 +198,8 @@ Partial Public Class frmApiary
     ''' </param>
     Private Sub DoHorizontalTranmitionOfMites(ByVal txtMitesSeazonalAroundText As Double)
         ' The whole exchange, including mites leaving, happens only in months for which
-        ' Me(time.Month) is True.
-        If Me(time.Month) Then
+        ' IsSummer(time.Month) is True.
+        If IsSummer(time.Month) Then
             Dim mitesWhichShouldGetIn As New List(Of miteGenom)
 
             SortColonies(SelectBy.MitesCount, False)
@@ -325,7 +325,7 @@ Partial Public Class frmApiary
                 DyingColoniesPerKrokDueMites += 1
                 SumOfDiedColoniesDueMites += 1
 
-                If Me(time.Month) Then
+                If IsSummer(time.Month) Then
                     ' Takes the first Count * ShareOfReivasion mites in list order, not a random
                     ' sample. With 200 mites and a share of 0.3, indices 0..59 are taken.
                     For cc1 = 0 To Colonies(pp).Mites.Count * ShareOfReivasion - 1
@@ -361,7 +361,7 @@ Partial Public Class frmApiary
                 ' 24..22 are removed.
                 For pp = swarmedColonies.Count - 1 To swarmedColonies.Count - 1 - CInt(swarmedColonies.Count * 0.1) Step -1
                     '10% leave their colony including mites which can pick colony again
-                    If Me(time.Month) Then
+                    If IsSummer(time.Month) Then
                         For cc1 = 0 To swarmedColonies(pp).Mites.Count * ShareOfReivasion - 1
                             mitesLeftToReinvade.Add(swarmedColonies(pp).Mites(cc1))
                         Next
@@ -421,7 +421,7 @@ Partial Public Class frmApiary
                 DyingColoniesPerKrokDueHungry += 1
                 SumOfDiedColoniesDueHungry += 1
 
-                If Me(time.Month) Then
+                If IsSummer(time.Month) Then
                     For cc1 = 0 To Coloniesfit(selectedColony).Mites.Count * ShareOfReivasion - 1
                         mitesLeftToReinvade.Add(Coloniesfit(selectedColony).Mites(cc1))
                     Next

@@ -144,7 +144,7 @@ Partial Public Class frmApiary
                                         {arrMitesAver(krokNo)})
         dataLine(krokNo) += "; " & arrMitesAver(krokNo)
         '################################################
-        If migStart(time.Month) Then
+        If IsSummer(time.Month) Then
             '################################################
             If Not d = krokNo Then
                 ' d holds the last step that was added, so a second Graph call in the same step
@@ -162,7 +162,7 @@ Partial Public Class frmApiary
                 txtMitesSeazonalAver.Text = RoundToValNumTXT(sumOfMitesInSeazon / sumOfColoniesInSeazon, 3)
             End If
         Else
-            ' Outside the months migStart accepts, the seasonal totals reset, so every season
+            ' Outside the months IsSummer accepts, the seasonal totals reset, so every season
             ' starts from zero.
             sumOfMitesInSeazon = 0
             sumOfColoniesInSeazon = 0

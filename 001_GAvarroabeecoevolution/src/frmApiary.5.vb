@@ -9,14 +9,14 @@ Partial Public Class frmApiary
     Inherits Form
 
     Dim Ukoncit As Boolean = False
-    Dim workingDirectory As String = System.IO.Path.Combine(Application.StartupPath, "Examples")
+    Friend workingDirectory As String = System.IO.Path.Combine(Application.StartupPath, "Examples")
     Public sw As StreamWriter
     Public Colonies As New List(Of Colony)
     ''' <summary>
     ''' The bound 10000 gives 10001 slots, indices 0 to 10000, because Visual Basic array bounds are
     ''' inclusive.
     ''' </summary>
-    Dim dataLine(10000) As String
+    Friend dataLine(10000) As String
     ''' <summary>
     ''' All these arrays share the bound of dataLine, so one index reaches a matching entry in each.
     ''' An index above 10000 throws IndexOutOfRangeException.
@@ -49,12 +49,8 @@ Partial Public Class frmApiary
     Dim _IsRuning As Boolean = False, _IsSaved As Boolean = True
     Dim sumOfMitesInSeazon As Double = 0
     Dim sumOfColoniesInSeazon As Double = 0
+    Dim d As Integer
 
-    ''' <summary>
-    ''' This holds the current task file. It starts as New.txt in the Examples folder under the
-    ''' startup path.
-    ''' </summary>
-    Dim File As FileInfo
 
     Public Sub New()
         ' Only the UI culture changes, so resources loaded by InitializeComponent use en-GB.
@@ -331,37 +327,37 @@ Partial Public Class frmApiary
     Private Sub SortColonies(selectBy1 As SelectBy, Optional graph As Boolean = False)
         Select Case selectBy1
             Case SelectBy.Health
-                Colonies.Sort(Function(x As Colony, y As Colony) x.Health < y.Health)
+                Colonies.Sort(Function(x As Colony, y As Colony) x.Health(x.Mites).CompareTo(y.Health(y.Mites)))
                 If graph Then ChartVlevoDole.ChartAreas(0).AxisX.Title = "Colonies, sorted by Health"
             Case SelectBy.MiteDrop
-                Colonies.Sort(Function(x As Colony, y As Colony) x.Daily_mite_drop < y.Daily_mite_drop)
+                Colonies.Sort(Function(x As Colony, y As Colony) x.DailyMiteDrop.CompareTo(y.DailyMiteDrop))
                 If graph Then ChartVlevoDole.ChartAreas(0).AxisX.Title = "Colonies, sorted by daily mitedrop"
             Case SelectBy.TimeSinceLastTreatment
-                Colonies.Sort(Function(x As Colony, y As Colony) x.LastTreatmentTime > y.LastTreatmentTime)
+                Colonies.Sort(Function(x As Colony, y As Colony) y.Queen.TimeSinceLastTreatment(time).CompareTo(x.Queen.TimeSinceLastTreatment(time)))
                 ChartVlevoDole.ChartAreas(0).AxisX.Title = "Colonies, sorted by time without treatment"
             Case SelectBy.TimeSinceLastTreatmentAndMiteDrop
                 ' This compares (T+1)/(D+1) between colonies without dividing, where T is
-                ' LastTreatmentTime and D is Daily_mite_drop. The +1 keeps both factors at least 1
+                ' TimeSinceLastTreatment and D is DailyMiteDrop. The +1 keeps both factors at least 1
                 ' when the values are zero or more, so the cross-multiplied form keeps the same
                 ' order as the ratios. For example, T=9, D=1 gives 10/2 = 5, and T=4, D=0 gives
                 ' 5/1 = 5, so those two colonies tie.
-                Colonies.Sort(Function(x As Colony, y As Colony) (x.LastTreatmentTime + 1) * (y.Daily_mite_drop + 1) > (y.LastTreatmentTime + 1) * (x.Daily_mite_drop + 1))
+                Colonies.Sort(Function(x As Colony, y As Colony) ((y.Queen.TimeSinceLastTreatment(time) + 1) * (x.DailyMiteDrop + 1)).CompareTo((x.Queen.TimeSinceLastTreatment(time) + 1) * (y.DailyMiteDrop + 1)))
                 If graph Then ChartVlevoDole.ChartAreas(0).AxisX.Title = "Colonies, sorted by treatment-free-period and daily mitedrop"
             Case SelectBy.MitesCount
-                Colonies.Sort(Function(x As Colony, y As Colony) x.Mites.Count < y.Mites.Count)
+                Colonies.Sort(Function(x As Colony, y As Colony) x.Mites.Count.CompareTo(y.Mites.Count))
                 If graph Then ChartVlevoDole.ChartAreas(0).AxisX.Title = "Colonies, sorted by mites count"
             Case SelectBy.MiteDropGrowRate
-                Colonies.Sort(Function(x As Colony, y As Colony) x.Daily_mite_drop_Grow_Rate < y.Daily_mite_drop_Grow_Rate)
+                Colonies.Sort(Function(x As Colony, y As Colony) x.MiteDropGrowRate.CompareTo(y.MiteDropGrowRate))
                 If graph Then
                     ChartVlevoDole.ChartAreas(0).AxisX.Title = "Colonies, sorted by daily-mite-drop-grow-rate"
                     ' This criterion is the only one that also retitles the upper chart.
                     ChartVlevoNahore.ChartAreas(0).AxisX.Title = "Colonies, sorted by daily-mite-drop-grow-rate"
                 End If
             Case SelectBy.SwarmsPerColony
-                Colonies.Sort(Function(x As Colony, y As Colony) x.SwarmCastsCount < y.SwarmCastsCount)
+                Colonies.Sort(Function(x As Colony, y As Colony) x.NoOfSwarms.CompareTo(y.NoOfSwarms))
                 If graph Then ChartVlevoDole.ChartAreas(0).AxisX.Title = "Colonies, sorted by tendency to swarming"
             Case SelectBy.CastedSwarms
-                Colonies.Sort(Function(x As Colony, y As Colony) x.Swarms.Count < y.Swarms.Count)
+                Colonies.Sort(Function(x As Colony, y As Colony) x.CastedSwarms.CompareTo(y.CastedSwarms))
                 If graph Then ChartVlevoDole.ChartAreas(0).AxisX.Title = "Colonies, sorted by casted swarms"
             Case Else
                 ' Any criterion not listed above shuffles the colonies instead of sorting them.

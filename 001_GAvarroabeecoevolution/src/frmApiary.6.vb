@@ -75,6 +75,18 @@ Partial Public Class frmApiary
         IsSaved = False
         ClearOutputControls()
     End Sub
+
+    Private Sub txt_KeyDown(sender As Object, e As KeyEventArgs)
+        txtInput_changed()
+    End Sub
+
+    Private Sub rbt_CheckedChanged(sender As Object, e As EventArgs)
+        txtInput_changed()
+    End Sub
+
+    Private Sub chb_CheckedChanged(sender As Object, e As EventArgs)
+        txtInput_changed()
+    End Sub
     ''' <summary>
     ''' Clicking sets the sender and clears the other three directly. This keeps exactly one mating
     ''' mode checked.

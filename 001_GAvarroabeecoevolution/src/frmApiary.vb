@@ -150,62 +150,6 @@ Partial Public Class frmApiary
     Private SelectBy1 As SelectBy
     Private Mating1 As Mating
 
-    'deklarace polí
-    ''' <summary>
-    ''' Arrays declared without bounds are Nothing until ReDim or an assignment gives them storage,
-    ''' so indexing one earlier throws NullReferenceException.
-    ''' </summary>
-    Dim arrColonies() As Integer
-    Dim arrMitesAver() As Double
-    Dim arrLethalNoOfMitesAver() As Double
-    Dim arrHorTransmissionAver() As Double
-    Dim arrGroomingAver() As Double
-    Dim arrNoOfSwarmsAver() As Double
-    ''' <summary>
-    ''' Unlike the other average arrays this one holds Integer, so any fractional average stored
-    ''' here loses its fraction.
-    ''' </summary>
-    Dim arrDaily_mite_dropAver() As Integer
-    Dim arrReproductiveRateAver() As Double
-    Dim arrPathogenityAver() As Double
-    Dim arrReproductiveCyclesAver() As Double
-
-    'promenne chartu
-    'seria colonies
-    ''' <summary>
-    ''' Series fields start as Nothing; a series must be created and added to a chart before points
-    ''' are added to it.
-    ''' </summary>
-    Dim serReproductiveRate_Colony As System.Windows.Forms.DataVisualization.Charting.Series
-    Dim serMiteReproductiveCycles_Colony As System.Windows.Forms.DataVisualization.Charting.Series
-    Dim serPathogenity_Colony As System.Windows.Forms.DataVisualization.Charting.Series
-    Dim serLethalNoOfMites_Colony As System.Windows.Forms.DataVisualization.Charting.Series
-    Dim serGrooming_Colony As System.Windows.Forms.DataVisualization.Charting.Series
-    Dim serHorTransmission_Colony As System.Windows.Forms.DataVisualization.Charting.Series
-    Dim serHealth_Colony As System.Windows.Forms.DataVisualization.Charting.Series
-    Dim serDaily_mite_drop_Colony As System.Windows.Forms.DataVisualization.Charting.Series
-
-    'seria time
-    Dim serMitesAverSeazonalTime As System.Windows.Forms.DataVisualization.Charting.Series
-    Dim serReproductiveRateTime As System.Windows.Forms.DataVisualization.Charting.Series
-    Dim serReproductiveCyclesTime As System.Windows.Forms.DataVisualization.Charting.Series
-    Dim serPathogenityTime As System.Windows.Forms.DataVisualization.Charting.Series
-    Dim serColoniesTime As System.Windows.Forms.DataVisualization.Charting.Series
-    Dim serColoniesTime2 As System.Windows.Forms.DataVisualization.Charting.Series
-
-    Dim serLethalNoOfMitesTime As System.Windows.Forms.DataVisualization.Charting.Series
-    Dim serGroomingTime As System.Windows.Forms.DataVisualization.Charting.Series
-    Dim serHorTransmissionTime As System.Windows.Forms.DataVisualization.Charting.Series
-    Dim serNoOfSwarmsTime As System.Windows.Forms.DataVisualization.Charting.Series
-    Dim serPathogenityRelativeTime As System.Windows.Forms.DataVisualization.Charting.Series
-    Dim serReproductiveRateRelativeTime As System.Windows.Forms.DataVisualization.Charting.Series
-    Dim serReproductiveCyclesRelativeTime As System.Windows.Forms.DataVisualization.Charting.Series
-    Dim serLethalNoOfMitesRelativeTime As System.Windows.Forms.DataVisualization.Charting.Series
-    Dim serGroomingRelativeTime As System.Windows.Forms.DataVisualization.Charting.Series
-    Dim serHorTransmissionRelativeTime As System.Windows.Forms.DataVisualization.Charting.Series
-    Dim serDaily_mite_dropTime As System.Windows.Forms.DataVisualization.Charting.Series
-
-    Private _IsSaved As Boolean
     ''' <summary>
     ''' Nothing until a FileInfo is assigned, so members such as FullName must not be read before
     ''' that.

@@ -4,7 +4,6 @@ using Microsoft.VisualBasic.CompilerServices;
 using System.Windows.Forms;
 using Bratemex.My;
 using Bratemex;
-using Bratemex.Services;
 namespace Bratemex.MyControls
 {
     /// <summary>
@@ -30,7 +29,10 @@ namespace Bratemex.MyControls
             Text,
             Numeric,
             Price,
-            DateShort
+            DateShort,
+            // The names the program's form designer uses.
+            enOnlyIntegers = Price,
+            enString = Text
         }
 
         /// <summary>
