@@ -78,15 +78,15 @@ namespace System.Windows.Forms.DataVisualization.Charting
             var plot = new RectangleF(40, top + 4, Width - 80, legendTop - top - 28);
             if (plot.Width < 10 || plot.Height < 10) return;
             g.DrawRectangle(Pens.Gray, plot.X, plot.Y, plot.Width, plot.Height);
-            var points = Series.SelectMany(s => s.Points).ToList();
-            if (points.Count == 0) return;
-            double minX = points.Min(p => p.XValue), maxX = points.Max(p => p.XValue);
+            var xs = Finite(Series.SelectMany(s => s.Points).Select(p => p.XValue));
+            if (xs.Count == 0) return;
+            double minX = xs.Min(), maxX = xs.Max();
             foreach (AxisType axis in new[] { AxisType.Primary, AxisType.Secondary })
             {
-                var onAxis = Series.Where(s => s.YAxisType == axis && s.Points.Count > 0).ToList();
-                if (onAxis.Count == 0) continue;
-                double minY = onAxis.SelectMany(s => s.Points).Min(p => p.YValues[0]);
-                double maxY = onAxis.SelectMany(s => s.Points).Max(p => p.YValues[0]);
+                var onAxis = Series.Where(s => s.YAxisType == axis).ToList();
+                var ys = Finite(onAxis.SelectMany(s => s.Points).Select(p => p.YValues[0]));
+                if (ys.Count == 0) continue;
+                double minY = ys.Min(), maxY = ys.Max();
                 float labelX = axis == AxisType.Primary ? 0 : plot.Right + 2;
                 g.DrawString(Label(maxY), Font, Brushes.Black, labelX, plot.Top);
                 g.DrawString(Label(minY), Font, Brushes.Black, labelX, plot.Bottom - Font.GetHeight(g));
@@ -103,6 +103,11 @@ namespace System.Windows.Forms.DataVisualization.Charting
                     }
                 }
             }
+        }
+
+        private static System.Collections.Generic.List<double> Finite(System.Collections.Generic.IEnumerable<double> values)
+        {
+            return values.Where(v => !double.IsNaN(v) && !double.IsInfinity(v)).ToList();
         }
 
         private static float Scale(double value, double min, double max)
