@@ -214,8 +214,13 @@ Partial Public Class frmApiary
 
     Private Sub UsersGuideToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles UsersGuideToolStripMenuItem.Click
         ' The manual is looked up next to the executable and opened by its file association.
-        ' Process.Start throws if the file is missing.
-        Process.Start(Application.StartupPath & "\Manual.pdf")
+        ' Process.Start throws if the file is missing. Mono hands a document to no opener, so
+        ' there the desktop's opener is started with the manual.
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            Process.Start("xdg-open", """" & Application.StartupPath & "/Manual.pdf""")
+        Else
+            Process.Start(Application.StartupPath & "\Manual.pdf")
+        End If
     End Sub
 #End Region
 

@@ -8,7 +8,8 @@ Imports System.Text
 ''' </summary>
 Public Module INIAccess
     ''' <summary>
-    ''' The key names of the section joined by Chr(0); "" when the file or section is missing.
+    ''' The key names of the section joined by Chr(0); "" when the file or section is missing, or
+    ''' no file is named.
     ''' </summary>
     Public Function INIRead(ByVal file As String, ByVal section As String) As String
         Dim keys As New List(Of String)
@@ -72,6 +73,7 @@ Public Module INIAccess
             End Using
         Catch ex As FileNotFoundException
         Catch ex As DirectoryNotFoundException
+        Catch ex As ArgumentException
         End Try
         Return lines
     End Function

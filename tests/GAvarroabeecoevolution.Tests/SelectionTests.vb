@@ -7,7 +7,7 @@ Public Class SelectionTests
     Private Shared Sub AssertSortedBy(ByVal selectBy As frmApiary.SelectBy, ByVal setUp As Action(Of Colony, Integer), ByVal key As Func(Of Colony, Double))
         Using frm As New frmApiary()
             frm.time = New Date(2001, 6, 1)
-            For Each v As Integer In Enumerable.Range(0, 50).OrderBy(Function(i) Bratemex.MyMath.Rnd.Next())
+            For Each v As Integer In Enumerable.Range(0, 50).OrderBy(Function(i) MyMath.Rnd.Next())
                 Dim col As Colony = NewColony(Queen(1000, swarms:=1), 0)
                 col.Queen.DateOfLastTreatment = frm.time
                 setUp(col, v)
