@@ -25,12 +25,7 @@ Public Module Services
     ''' The open dialog started in directory with filter; the chosen full path, or "" on Cancel.
     ''' </summary>
     Public Function OpenFile(ByVal directory As String, ByVal filter As String) As String
-        Using dialog As New OpenFileDialog
-            dialog.InitialDirectory = directory
-            dialog.Filter = filter
-            If dialog.ShowDialog() = DialogResult.OK Then Return dialog.FileName
-        End Using
-        Return ""
+        Return ChosenFile(New OpenFileDialog, directory, filter)
     End Function
 
     ''' <summary>
@@ -38,10 +33,13 @@ Public Module Services
     ''' path, or "" on Cancel.
     ''' </summary>
     Public Function SaveAs(ByVal directory As String, ByVal filter As String, ByVal fileName As String) As String
-        Using dialog As New SaveFileDialog
+        Return ChosenFile(New SaveFileDialog With {.FileName = fileName}, directory, filter)
+    End Function
+
+    Private Function ChosenFile(ByVal dialog As FileDialog, ByVal directory As String, ByVal filter As String) As String
+        Using dialog
             dialog.InitialDirectory = directory
             dialog.Filter = filter
-            dialog.FileName = fileName
             If dialog.ShowDialog() = DialogResult.OK Then Return dialog.FileName
         End Using
         Return ""
