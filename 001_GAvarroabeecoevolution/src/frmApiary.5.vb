@@ -59,6 +59,10 @@ Partial Public Class frmApiary
         Dim cultureInfo As New System.Globalization.CultureInfo("en-gb")
         Threading.Thread.CurrentThread.CurrentUICulture = cultureInfo
         InitializeComponent()
+        ' Mono registers a top-level menu item's shortcut only when it is set on the laid-out item,
+        ' so F9 is set once more.
+        Start_StopToolStripMenuItem.ShortcutKeys = Keys.None
+        Start_StopToolStripMenuItem.ShortcutKeys = Keys.F9
 
         serMitesTime.ChartType = SeriesChartType.Line
         serMitesTime.Color = Color.Brown

@@ -10,6 +10,7 @@ Partial Public Class frmApiary
     ''' txtNoOfYears years or until Ukoncit is raised (F9, or every colony dead).
     ''' </summary>
     Private Sub Main()
+        KeyPreview = True
         Ukoncit = False
         ClearGraphs()
         time = StartDate
@@ -61,6 +62,14 @@ Partial Public Class frmApiary
             Application.DoEvents()
         Loop
         IsRunning = False
+    End Sub
+
+    ''' <summary>
+    ''' Under Mono the DoEvents of a run hands no shortcut key to the menu, so F9 typed during the
+    ''' run comes in as the window's key press (KeyPreview) and stops it.
+    ''' </summary>
+    Private Sub frmApiary_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+        If e.KeyCode = Keys.F9 AndAlso IsRunning Then Start_StopToolStripMenuItem.PerformClick()
     End Sub
 
 End Class

@@ -42,13 +42,26 @@ Public Class RunTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' F9 in the comments box: as the idle window's message loop passes it on, or as the message
+    ''' dispatch of a running step hands it to the box.
+    ''' </summary>
+    Private Shared Sub PressF9(ByVal frm As frmApiary, ByVal running As Boolean)
+        Dim key As Message = Message.Create(frm.txtKomentar.Handle, &H100, New IntPtr(Keys.F9), IntPtr.Zero)
+        If Not running Then
+            frm.PreProcessMessage(key)
+        Else
+            GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.txtKomentar, New Object() {key})
+        End If
+    End Sub
+
     <Fact>
-    Public Sub F9DuringTheRunStopsIt()
+    Public Sub F9StartsTheRunAndF9AgainStopsIt()
         Using frm As frmApiary = SmallApiary(10)
             AddHandler frm.txtDatum.TextChanged, Sub()
-                                                     If frm.krokNo = 3 Then frm.Start_StopToolStripMenuItem.PerformClick()
+                                                     If frm.krokNo = 3 Then PressF9(frm, True)
                                                  End Sub
-            frm.Start_StopToolStripMenuItem.PerformClick()
+            PressF9(frm, False)
 
             Assert.Equal(4, frm.krokNo)
             Assert.Equal("Start (F9)", frm.Start_StopToolStripMenuItem.Text)
