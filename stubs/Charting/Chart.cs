@@ -14,11 +14,11 @@ using System.Linq;
 namespace System.Windows.Forms.DataVisualization.Charting
 {
     public enum SeriesChartType { Point, Line }
-    public enum MarkerStyle { None, Square, Circle }
+    public enum MarkerStyle { None, Square }
     public enum AxisType { Primary, Secondary }
-    public enum Docking { Top, Right, Bottom, Left }
-    public enum DateTimeIntervalType { Auto, Number, Years, Months, Weeks, Days }
-    [Flags] public enum AreaAlignmentOrientations { None = 0, Vertical = 1, Horizontal = 2, All = 3 }
+    public enum Docking { Bottom }
+    public enum DateTimeIntervalType { Auto, Years }
+    public enum AreaAlignmentOrientations { All }
 
     public class Chart : Control, ISupportInitialize
     {
@@ -201,8 +201,6 @@ namespace System.Windows.Forms.DataVisualization.Charting
             MajorGrid = new Grid();
             MinorGrid = new Grid();
             MajorTickMark = new Grid();
-            Minimum = double.NaN;
-            Maximum = double.NaN;
         }
 
         public string Title { get; set; }
