@@ -20,7 +20,10 @@ Module AuxiliaryFunctions
     Sub SaveTask(ByVal frm As frmApiary, ByVal bSaveAs As Boolean)
 
         If bSaveAs = True Or frm.File Is Nothing Then
-            frm.File = New System.IO.FileInfo(Services.SaveAs(frm.workingDirectory, "(.txt)|*.txt", Nothing))
+            Dim chosenFile As String = Services.SaveAs(frm.workingDirectory, "(.txt)|*.txt", Nothing)
+            ' Cancel gives "": nothing is written and the current file stays.
+            If chosenFile = "" Then Exit Sub
+            frm.File = New System.IO.FileInfo(chosenFile)
         End If
 
         If frm.File Is Nothing Then

@@ -30,7 +30,7 @@ Partial Public Class frmApiary
 
         'colonies around: their drones, their mites and their share of the horizontal transmission
         droneAround = New BeeGenome()
-        droneAround.Gens.Add(New beeGen(txtGroomingAround.Text, txtHorTransmissionAround.Text / 100, txtLethalNoOfMitesAround.Text, txtNoOfSwarmsAround.Text))
+        droneAround.Gens.Add(New beeGen(txtGroomingAround.Text, txtHorTransmissionAround.Text / 100, txtLethalNoOfMitesAround.Text, txtColonyReprodAround.Text))
         miteAround = New miteGenom(BeeGenome.enSex.female, Me)
         miteAround.Pathogenity = txtPathogenityAround.Text
         miteAround.ReproductiveRate = txtReproductiveRateAround.Text

@@ -252,7 +252,7 @@ Partial Class frmApiary
         Me.TextBox1 = New System.Windows.Forms.TextBox()
         Me.TextBox2 = New System.Windows.Forms.TextBox()
         Me.Label18 = New System.Windows.Forms.Label()
-        Me.txtNoOfSwarmsAround = New Bratemex.MyControls.TextBox()
+        Me.txtColonyReprodAround = New Bratemex.MyControls.TextBox()
         Me.txtHorTransmissionAround = New Bratemex.MyControls.TextBox()
         Me.txtLethalNoOfMitesAround = New Bratemex.MyControls.TextBox()
         Me.txtGroomingAround = New Bratemex.MyControls.TextBox()
@@ -1055,7 +1055,7 @@ Partial Class frmApiary
         'gbColoniesAround
         '
         Me.gbColoniesAround.BackColor = System.Drawing.Color.Orange
-        Me.gbColoniesAround.Controls.Add(Me.txtNoOfSwarmsAround)
+        Me.gbColoniesAround.Controls.Add(Me.txtColonyReprodAround)
         Me.gbColoniesAround.Controls.Add(Me.txtHorTransmissionAround)
         Me.gbColoniesAround.Controls.Add(Me.Label41)
         Me.gbColoniesAround.Controls.Add(Me.Label42)
@@ -1756,24 +1756,24 @@ Partial Class frmApiary
         Me.Label18.TabIndex = 2
         Me.Label18.Text = "Average" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "  values"
         '
-        'txtNoOfSwarmsAround
+        'txtColonyReprodAround
         '
-        Me.txtNoOfSwarmsAround.ConvertNaNToZero = True
-        Me.txtNoOfSwarmsAround.EntryType = Bratemex.MyControls.TextBox.enEntryType.enOnlyIntegers
-        Me.txtNoOfSwarmsAround.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
-        Me.txtNoOfSwarmsAround.KeyPressMessageIfNotEnabled = "The value can not be changed during calculation!"
-        Me.txtNoOfSwarmsAround.Location = New System.Drawing.Point(134, 148)
-        Me.txtNoOfSwarmsAround.Name = "txtNoOfSwarmsAround"
+        Me.txtColonyReprodAround.ConvertNaNToZero = True
+        Me.txtColonyReprodAround.EntryType = Bratemex.MyControls.TextBox.enEntryType.enOnlyIntegers
+        Me.txtColonyReprodAround.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
+        Me.txtColonyReprodAround.KeyPressMessageIfNotEnabled = "The value can not be changed during calculation!"
+        Me.txtColonyReprodAround.Location = New System.Drawing.Point(134, 148)
+        Me.txtColonyReprodAround.Name = "txtColonyReprodAround"
         PrintInfo1.Jednotky = ""
         PrintInfo1.Text = ""
-        Me.txtNoOfSwarmsAround.Print = PrintInfo1
-        Me.txtNoOfSwarmsAround.Size = New System.Drawing.Size(63, 22)
-        Me.txtNoOfSwarmsAround.TabIndex = 20
-        Me.txtNoOfSwarmsAround.Text = "0"
+        Me.txtColonyReprodAround.Print = PrintInfo1
+        Me.txtColonyReprodAround.Size = New System.Drawing.Size(63, 22)
+        Me.txtColonyReprodAround.TabIndex = 20
+        Me.txtColonyReprodAround.Text = "0"
         WizardInfo1.Image = Nothing
         WizardInfo1.Text = ""
         WizardInfo1.Title = ""
-        Me.txtNoOfSwarmsAround.Wizard = WizardInfo1
+        Me.txtColonyReprodAround.Wizard = WizardInfo1
         '
         'txtHorTransmissionAround
         '

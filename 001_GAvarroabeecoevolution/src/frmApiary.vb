@@ -98,7 +98,7 @@ Partial Public Class frmApiary
     Friend WithEvents LineShape2 As Microsoft.VisualBasic.PowerPacks.LineShape
     Friend WithEvents LineShape1 As Microsoft.VisualBasic.PowerPacks.LineShape
     Friend WithEvents UsersGuideToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents txtNoOfSwarmsAround As Bratemex.MyControls.TextBox
+    Friend WithEvents txtColonyReprodAround As Bratemex.MyControls.TextBox
     Friend WithEvents Label46 As System.Windows.Forms.Label
     Friend WithEvents LineShape5 As Microsoft.VisualBasic.PowerPacks.LineShape
     Friend WithEvents TextBox2 As System.Windows.Forms.TextBox

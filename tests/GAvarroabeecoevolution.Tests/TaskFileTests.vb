@@ -41,6 +41,43 @@ Public Class TaskFileTests
     End Sub
 
     <Fact>
+    Public Sub CancelInSaveAsWritesNothingAndKeepsTheWindowAsItWas()
+        Using frm As New frmApiary()
+            frm.Show()
+            Dim title As String = frm.Text
+            Dim current As FileInfo = frm.File
+            Answer(Nothing)
+            frm.SaveAsToolStripMenuItem.PerformClick()
+            Assert.Same(current, frm.File)
+            Assert.Equal(title, frm.Text)
+            Assert.Empty(Directory.GetFileSystemEntries(folder))
+        End Using
+
+        Using frm As frmApiary = RunTests.SmallApiary(1)
+            frm.Start_StopToolStripMenuItem.PerformClick()
+            Dim task As String = Path.Combine(folder, "run1.txt")
+            Answer(task)
+            frm.SaveAsToolStripMenuItem.PerformClick()
+            Dim saved() As Byte = File.ReadAllBytes(task)
+            Dim title As String = frm.Text
+            Dim colonies As String = frm.txtColonies_count.Text
+
+            Answer(Nothing)
+            frm.SaveAsToolStripMenuItem.PerformClick()
+            Assert.Equal(task, frm.File.FullName)
+            Assert.Equal(title, frm.Text)
+            Assert.True(frm.IsSaved)
+            Assert.Equal(colonies, frm.txtColonies_count.Text)
+            Assert.Equal(saved, File.ReadAllBytes(task))
+            Assert.Equal({Path.Combine(folder, "run1"), task}, Directory.GetFileSystemEntries(folder).OrderBy(Function(f) f.Length))
+
+            frm.txtKomentar.Text = "saved after Cancel"
+            frm.SaveToolStripMenuItem.PerformClick()
+            Assert.Equal("saved after Cancel", INIAccess.INIRead(task, "Input", "txtKomentar"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SaveWritesIntoTheOpenedTaskTheShippedExampleForOne()
         Dim example As String = Path.Combine(Path.GetDirectoryName(GetType(frmApiary).Assembly.Location), "Examples", "Default.txt")
         Dim task As String = Path.Combine(folder, "Default.txt")
@@ -116,6 +153,7 @@ Public Class TaskFileTests
             frm.txtHorTransmissionAver.Text = "0.3"
             frm.txtMitesSeazonalAver.Text = "120"
             frm.txtPathogenityAver.Text = "1.1"
+            frm.txtColonyReprodAver.Text = "1.06"
             Answer(task)
             frm.SaveAsToolStripMenuItem.PerformClick()
         End Using
@@ -129,7 +167,7 @@ Public Class TaskFileTests
             Assert.Equal("0.3", frm.txtHorTransmissionAround.Text)
             Assert.Equal("120", frm.txtMitesSeazonalAround.Text)
             Assert.Equal("1.1", frm.txtPathogenityAround.Text)
-            Assert.Equal("0", frm.txtNoOfSwarmsAround.Text)
+            Assert.Equal("1.06", frm.txtColonyReprodAround.Text)
 
             frm.btnClear.PerformClick()
             Assert.All(frm.gbColoniesAround.Controls.OfType(Of TextBox)(), Sub(box) Assert.Equal("0", box.Text))
