@@ -160,11 +160,14 @@ Module AuxiliaryFunctions
         Dim r As Integer
         Dim c As Object
         Try
-            ' If the open dialog throws, the exception is swallowed and frm.File keeps its
-            ' previous value, so the reads below use that file.
-            frm.File = New System.IO.FileInfo(Services.OpenFile(frm.workingDirectory, "(.txt)|*.txt"))
+            ' Cancel gives "", and a failing dialog is reported: either way nothing is read and the
+            ' window keeps its inputs.
+            Dim chosenFile As String = Services.OpenFile(frm.workingDirectory, "(.txt)|*.txt")
+            If chosenFile = "" Then Exit Sub
+            frm.File = New System.IO.FileInfo(chosenFile)
         Catch ex As Exception
-
+            Services.mboxErr(ex.Message)
+            Exit Sub
         End Try
 
 

@@ -336,6 +336,8 @@ Public Class Colony
                     If VirtulNewCopy.Age > VirtulNewCopy.ReproductiveCycles Then
                         Debugger.Break()
                     End If
+                Else
+                    _MiteDrop += 1
                 End If
 
                 If Mites.Remove(Mite) = False Then

@@ -12,9 +12,8 @@ Partial Public Class frmApiary
             ' The version comes from the executable's last write time, so it changes whenever the
             ' file is rewritten, not on a numbered release.
             Dim lastModifiedDate As Date = System.IO.File.GetLastWriteTime(Application.ExecutablePath)
-            ' The revision is the hour and minute joined as text, so 14:05 gives "14" & "5" = 145
-            ' and 23:59 gives 2359, which fits in an Integer.
-            Return New Version(lastModifiedDate.Year, lastModifiedDate.Month, lastModifiedDate.Day, CInt(CStr(lastModifiedDate.Hour) & CStr(lastModifiedDate.Minute)))
+            ' The revision is the hour and minute as hhmm, so 14:05 gives 1405 and 23:59 gives 2359.
+            Return New Version(lastModifiedDate.Year, lastModifiedDate.Month, lastModifiedDate.Day, lastModifiedDate.Hour * 100 + lastModifiedDate.Minute)
         End Get
     End Property
     Const StartDate As Date = #10/1/2000 12:14:00 PM#

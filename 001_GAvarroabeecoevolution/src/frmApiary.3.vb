@@ -51,9 +51,7 @@ Partial Public Class frmApiary
             _file = value
             ' Setting Nothing stores it but leaves the title, names and directories as they were.
             If _file Is Nothing Then Exit Property
-            ' Replace strips every occurrence of the extension text, not only the trailing one.
-            ' For example, "run.x.x" with extension ".x" becomes "run".
-            shortFileName = _file.Name.Replace(_file.Extension, "")
+            shortFileName = System.IO.Path.GetFileNameWithoutExtension(_file.Name)
             ' Must come after _file is assigned, because Me_text reads File.
             Me.Text = Me_text
             workingDirectory = _file.Directory.FullName
@@ -65,7 +63,7 @@ Partial Public Class frmApiary
 
     Private ReadOnly Property Me_text As String
         Get
-            shortFileName = File.Name.Replace(File.Extension, "")
+            shortFileName = System.IO.Path.GetFileNameWithoutExtension(File.Name)
             Return System.Reflection.Assembly.GetEntryAssembly.GetName.Name & "  " & Me.Version.ToString & " - " & shortFileName
         End Get
     End Property
@@ -391,10 +389,9 @@ Partial Public Class frmApiary
                 If Colonies(pp).age < 12 Then Coloniesfit.Insert(0, Colonies(pp))
             Next
 
-            ' Culls fit colonies one at a time until the apiary is back to InitialNoOfColonies.
-            ' This requires Coloniesfit to hold at least Colonies.Count - InitialNoOfColonies
-            ' entries.
-            While Colonies.Count > InitialNoOfColonies
+            ' Culls fit colonies one at a time until the apiary is back to InitialNoOfColonies or
+            ' no fit colony is left.
+            While Colonies.Count > InitialNoOfColonies And Coloniesfit.Count > 0
                 'One cycle per one colonies which will die
                 'Roulletwheel
                 Dim c() As Double

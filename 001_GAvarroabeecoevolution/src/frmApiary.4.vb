@@ -154,7 +154,7 @@ Partial Public Class frmApiary
             End If
             '################################################
             d = krokNo
-            If time.Month = 9 And time.Day <= d Then
+            If time.Month = 9 And time.Day <= krok Then
                 '################################################
                 serMitesAverSeazonalTime.Points.AddXY(arrTime(krokNo),
                                             {sumOfMitesInSeazon / sumOfColoniesInSeazon})
@@ -209,8 +209,9 @@ Partial Public Class frmApiary
         ' proportion to their number. With 20 around and 30 in the apiary, 10*20/50 = 4 drones
         ' come from outside, then 6 from within. The result is rounded to an Integer.
         Dim noOfDronesFromOuterColonies As Integer = 10 * CDbl(txtColoniesAroundNoOf.Text) / (Colonies.Count + CDbl(txtColoniesAroundNoOf.Text))
-        ' via is a local copy, so the switch to within-apiary mating lasts only for this call.
-        Dim via As Mating = Mating1
+        ' via is a local copy, so the switch to within-apiary mating lasts only for this call. With
+        ' no drone from outside, outside mating starts within the apiary.
+        Dim via As Mating = If(Mating1 = Mating.NaturalOutsideApiary And noOfDronesFromOuterColonies = 0, Mating.NaturalWithinApiary, Mating1)
         '#########################################################
         For j As Integer = 1 To 10
             Select Case via

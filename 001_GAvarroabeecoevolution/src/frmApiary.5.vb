@@ -338,7 +338,7 @@ Partial Public Class frmApiary
                 If graph Then ChartVlevoDole.ChartAreas(0).AxisX.Title = "Colonies, sorted by daily mitedrop"
             Case SelectBy.TimeSinceLastTreatment
                 Colonies.Sort(Function(x As Colony, y As Colony) y.Queen.TimeSinceLastTreatment(time).CompareTo(x.Queen.TimeSinceLastTreatment(time)))
-                ChartVlevoDole.ChartAreas(0).AxisX.Title = "Colonies, sorted by time without treatment"
+                If graph Then ChartVlevoDole.ChartAreas(0).AxisX.Title = "Colonies, sorted by time without treatment"
             Case SelectBy.TimeSinceLastTreatmentAndMiteDrop
                 ' This compares (T+1)/(D+1) between colonies without dividing, where T is
                 ' TimeSinceLastTreatment and D is DailyMiteDrop. The +1 keeps both factors at least 1

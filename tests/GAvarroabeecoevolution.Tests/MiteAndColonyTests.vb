@@ -121,6 +121,8 @@ Public Class MiteAndColonyTests
         col.Mites.Add(Mite(100, 20, 1))
         col.DoCrossoverMites(frm, New Date(2001, 6, 1))
         Assert.Equal(30, col.Mites.Count)
+        ' Both mites end their single cycle and drop, the mate as well as the mother.
+        Assert.Equal(2 / 21, col.DailyMiteDrop, 9)
         Return col.Mites.Where(Function(m) (m.Pathogenity < 10) <> (m.SemenInSpermatheca(0).Pathogenity < 10)).Count()
     End Function
 

@@ -119,6 +119,9 @@ Public Class SelectionTests
             Dim drones As List(Of BeeGenome) = frm.drones1(breeders, mated)
             Assert.All(drones.Take(6), Sub(d) Assert.Same(around, d))
             Assert.All(drones.Skip(6), Sub(d) Assert.Contains(Math.Round(d.Gens(0).Grooming), {1.0, 2.0}))
+            ' With no colonies around every drone comes from within.
+            frm.txtColoniesAroundNoOf.Text = "0"
+            Assert.All(groomings(), Sub(g) Assert.Contains(g, {1.0, 2.0}))
         End Using
     End Sub
 
@@ -156,6 +159,15 @@ Public Class SelectionTests
             CallPrivate(frm, "LetThemDie", 0.5, False)
             Assert.Equal(4, frm.Colonies.Count)
             Assert.Subset(frm.Colonies.ToHashSet(), neverSwarmed.ToHashSet())
+            ' With too few young swarming colonies, hunger takes those there are and no more.
+            frm.Colonies.Clear()
+            For i As Integer = 1 To 8
+                frm.Colonies.Add(NewColony(Queen(100000), 0))
+                frm.Colonies(i - 1).CastedSwarms = If(i <= 6, 0, 1)
+            Next
+            CallPrivate(frm, "LetThemDie", 0.5, False)
+            Assert.Equal(6, frm.Colonies.Count)
+            Assert.All(frm.Colonies, Sub(c) Assert.Equal(0, c.CastedSwarms))
         End Using
     End Sub
 End Class

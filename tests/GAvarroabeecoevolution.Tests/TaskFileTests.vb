@@ -92,6 +92,12 @@ Public Class TaskFileTests
             frm.SaveToolStripMenuItem.PerformClick()
             Assert.Equal("7", INIAccess.INIRead(task, "Input", "txtNoOfYears"))
             Assert.False(frm.Text.EndsWith("*"))
+            ' Cancel in Open reads nothing: an edit made since stays.
+            frm.txtNoOfYears.Text = "5"
+            Answer(Nothing)
+            frm.OpenToolStripMenuItem.PerformClick()
+            Assert.Equal("5", frm.txtNoOfYears.Text)
+            Assert.Equal(task, frm.File.FullName)
         End Using
     End Sub
 
