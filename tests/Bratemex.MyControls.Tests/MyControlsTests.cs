@@ -63,6 +63,9 @@ namespace Bratemex.MyControls.Tests
             var box = new TypedTextBox { Text = "5" };
             box.Text = "";
             Assert.Equal("0", box.Text);
+            // The next key typed replaces the "0".
+            box.SelectedText = "7";
+            Assert.Equal("7", box.Text);
             box.ConvertNaNToZero = false;
             box.Text = "";
             Assert.Null(box.GetText());

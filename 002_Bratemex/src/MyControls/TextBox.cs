@@ -75,11 +75,15 @@ namespace Bratemex.MyControls
                     if (copyBack[0])
                         NewLateBinding.LateSetComplex(sender, null, "text", new object[] { carkaArgs[0] }, null, null, true, false);
                     NewLateBinding.LateSet(sender, null, "text", new object[] { converted }, null, null);
-                    // Clearing the field mid-edit shows "0" at once while conversion is on.
+                    // Clearing the field mid-edit shows "0" at once while conversion is on, selected so
+                    // that the next key typed replaces it.
                     if (Operators.ConditionalCompareObjectEqual(NewLateBinding.LateGet(sender, null, "Text", new object[] { }, null, null, null), "", false))
                     {
                         if (_ConvertNaNToZero)
+                        {
                             NewLateBinding.LateSet(sender, null, "text", new object[] { "0"}, null, null);
+                            NewLateBinding.LateCall(sender, null, "SelectAll", new object[] { }, null, null, null, true);
+                        }
                     }
                     return;
             }
