@@ -201,7 +201,7 @@ Public Module MyMath
         While True
             Dim index As Integer = str.LastIndexOf(dci)
             If index >= 0 Or no <= 0 Then Exit While
-            str = str & "."
+            str = str & dci
         End While
         Dim i As Integer
         Dim CountOfZero As Integer = no - str.Length + str.LastIndexOf(dci) + 1
@@ -240,9 +240,9 @@ Public Module MyMath
         Dim distance As Double = Double.PositiveInfinity
         Dim vrat As Double
         For i = 0 To array.Length - 1
-            If Math.Abs(number - array(i)) < distance Then
+            If array(i) > number And array(i) - number < distance Then
                 vrat = array(i)
-                distance = number - array(i)
+                distance = array(i) - number
             End If
         Next
         Return vrat
@@ -323,10 +323,10 @@ Public Module MyMath
                         End Select
                 End Select
             Case Else
-                ' This sets the calling thread's UI culture and leaves it set after return. An
-                ' unknown culture name throws here.
-                Thread.CurrentThread.CurrentUICulture = New CultureInfo(lang)
-                Return Thread.CurrentThread.CurrentUICulture.DateTimeFormat.GetMonthName(mesicNumber)
+                ' The month name comes from the culture lang; the thread's cultures stay as they
+                ' were. An unknown culture name throws here.
+                Dim culture As New CultureInfo(lang)
+                Return culture.DateTimeFormat.GetMonthName(mesicNumber)
         End Select
         Return ""
     End Function
@@ -621,7 +621,7 @@ Public Module MyMath
         ''' Five decimals in the current culture. A negative imaginary part prints as " - " and its
         ''' magnitude, so (1, -2.5) gives "1 - 2.5 i". Math.Sign throws for a NaN imaginary part.
         ''' </summary>
-        Public Function ToString() As String
+        Public Overrides Function ToString() As String
             Dim s As String = Math.Round(_Re, 5)
             If Math.Sign(_Im) >= 0 Then
                 s = s & " + " & Math.Round(_Im, 5) & " i"

@@ -36,6 +36,12 @@ Public Class MyMathTests
         Assert.Equal("2.500", MyMath.RoundTXT(2.5, 3))
         Assert.Equal("2", MyMath.RoundTXT(2.5, 0))
         Assert.Equal("2.50", MyMath.RoundTXTDot(2.5, 2))
+        Try
+            Thread.CurrentThread.CurrentCulture = New CultureInfo("cs-CZ")
+            Assert.Equal("2,00", MyMath.RoundTXTDot(2, 2))
+        Finally
+            Thread.CurrentThread.CurrentCulture = CultureInfo.InvariantCulture
+        End Try
         Assert.Equal(2, MyMath.Order(999))
         Assert.Equal(-2, MyMath.Order(0.05))
         Assert.Equal(Integer.MinValue, MyMath.Order(0))
@@ -70,6 +76,7 @@ Public Class MyMathTests
         Assert.Equal(0, index)
         Assert.True(MyMath.findValueIndexInSortedArray(CDbl(0.1F), {0.1F, 0.2F}, index, 0, 1))
         Assert.False(MyMath.findValueIndexInSortedArray(0.1, {0.1F, 0.2F}, index, 0, 1))
+        Assert.Equal(7.0, MyMath.NextNum(5, {4.0, 7.0, 9.0}))
     End Sub
 
     <Fact>
@@ -141,6 +148,7 @@ Public Class MyMathTests
         Assert.Equal("2 + 4 i", (a * 2.0).ToString())
         Assert.Equal("0.5 + 1 i", (a / 2.0).ToString())
         Assert.Equal("1 - 2.5 i", New MyMath.Complex(1, -2.5).ToString())
+        Assert.Equal("(1 - 2.5 i)", String.Format("({0})", New MyMath.Complex(1, -2.5)))
         Assert.Equal(5.0, New MyMath.Complex(3, 4).Modul)
         Assert.Equal(-3 * Math.PI / 2, New MyMath.Complex(0, 1).PsiRad, 12)
         Assert.Equal(-Math.PI, New MyMath.Complex(-1, 0).PsiRad, 12)
