@@ -20,8 +20,8 @@ Public Class Colony
             ' alleles 2 and 4 give 3, drones averaging 1 give (3 + 1) / 2 = 2. At least ten semen
             ' entries are needed.
             _NoOfSwarms = (Me.Queen.Gens(0).NoOfSwarms + Me.Queen.Gens(1).NoOfSwarms) / 2
-            For i As Integer = 0 To 10 - 1
-                _NoOfSwarms = _NoOfSwarms + (Me.Queen.SemenInSpermatheca(i).Gens(0).NoOfSwarms / 10)
+            For i As Integer = 0 To BeeGenome.NoOfMatingDrones - 1
+                _NoOfSwarms = _NoOfSwarms + (Me.Queen.SemenInSpermatheca(i).Gens(0).NoOfSwarms / BeeGenome.NoOfMatingDrones)
             Next
             Return _NoOfSwarms / 2
         End Get
@@ -32,8 +32,8 @@ Public Class Colony
     Public ReadOnly Property Grooming As Double
         Get
             _grooming = (Me.Queen.Gens(0).Grooming + Me.Queen.Gens(1).Grooming) / 2
-            For i As Integer = 0 To 10 - 1
-                _grooming = _grooming + (Me.Queen.SemenInSpermatheca(i).Gens(0).Grooming / 10)
+            For i As Integer = 0 To BeeGenome.NoOfMatingDrones - 1
+                _grooming = _grooming + (Me.Queen.SemenInSpermatheca(i).Gens(0).Grooming / BeeGenome.NoOfMatingDrones)
             Next
             Return _grooming / 2
         End Get
@@ -46,8 +46,8 @@ Public Class Colony
             ' Each assignment to this Integer rounds, so small drone shares can vanish: 100 plus a
             ' drone value of 4 gives 100.4, which rounds back to 100.
             _LethalNoOfMites = (Me.Queen.Gens(0).LethalNoOfMites + Me.Queen.Gens(1).LethalNoOfMites) / 2
-            For i As Integer = 0 To 10 - 1
-                _LethalNoOfMites = _LethalNoOfMites + (Me.Queen.SemenInSpermatheca(i).Gens(0).LethalNoOfMites / 10)
+            For i As Integer = 0 To BeeGenome.NoOfMatingDrones - 1
+                _LethalNoOfMites = _LethalNoOfMites + (Me.Queen.SemenInSpermatheca(i).Gens(0).LethalNoOfMites / BeeGenome.NoOfMatingDrones)
             Next
             Return _LethalNoOfMites / 2
         End Get
@@ -58,8 +58,8 @@ Public Class Colony
     Public ReadOnly Property HorTransmission As Double
         Get
             _HorTransmission = (Me.Queen.Gens(0).HorTransmission + Me.Queen.Gens(1).HorTransmission) / 2
-            For i As Integer = 0 To 10 - 1
-                _HorTransmission = _HorTransmission + (Me.Queen.SemenInSpermatheca(i).Gens(0).HorTransmission / 10)
+            For i As Integer = 0 To BeeGenome.NoOfMatingDrones - 1
+                _HorTransmission = _HorTransmission + (Me.Queen.SemenInSpermatheca(i).Gens(0).HorTransmission / BeeGenome.NoOfMatingDrones)
             Next
             Return _HorTransmission / 2
         End Get
@@ -124,7 +124,7 @@ Public Class Colony
     Property DailyMiteDrop(Optional save As Boolean = False) As Double
         Get
             ' The getter ignores save; 420 stored drops read as 20 per day.
-            Return _MiteDrop / 21
+            Return _MiteDrop / frmApiary.krok
         End Get
         Set(value As Double)
             ' Shifting the history before overwriting keeps the last three values for
@@ -166,7 +166,7 @@ Public Class Colony
 
     Public ReadOnly Property Daily_mite_dropPerTreatmentInterval(ByVal time As Date) As Double
         Get
-            Daily_mite_dropPerTreatmentInterval = _MiteDrop / 21 / Broodcells(time)
+            Daily_mite_dropPerTreatmentInterval = _MiteDrop / frmApiary.krok / Broodcells(time)
         End Get
     End Property
 
@@ -370,7 +370,7 @@ Public Class Colony
         If Mites.Count < 1 Then Exit Sub
         ' Grooming 0.001 on 1000 mites gives 0.021 * ln(1000) * 1000 = 145. A single mite gives
         ' ln(1) = 0, so nothing is groomed.
-        Dim groomedmites As Integer = Grooming * 21 * Math.Log(Mites.Count) * Mites.Count
+        Dim groomedmites As Integer = Grooming * frmApiary.krok * Math.Log(Mites.Count) * Mites.Count
         For i As Integer = 1 To groomedmites
             ' Grooming always leaves at least one mite.
             If Mites.Count < 2 Then

@@ -208,12 +208,12 @@ Partial Public Class frmApiary
         ' This is the share of the 10 drones that comes from colonies outside the apiary, in
         ' proportion to their number. With 20 around and 30 in the apiary, 10*20/50 = 4 drones
         ' come from outside, then 6 from within. The result is rounded to an Integer.
-        Dim noOfDronesFromOuterColonies As Integer = 10 * CDbl(txtColoniesAroundNoOf.Text) / (Colonies.Count + CDbl(txtColoniesAroundNoOf.Text))
+        Dim noOfDronesFromOuterColonies As Integer = BeeGenome.NoOfMatingDrones * CDbl(txtColoniesAroundNoOf.Text) / (Colonies.Count + CDbl(txtColoniesAroundNoOf.Text))
         ' via is a local copy, so the switch to within-apiary mating lasts only for this call. With
         ' no drone from outside, outside mating starts within the apiary.
         Dim via As Mating = If(Mating1 = Mating.NaturalOutsideApiary And noOfDronesFromOuterColonies = 0, Mating.NaturalWithinApiary, Mating1)
         '#########################################################
-        For j As Integer = 1 To 10
+        For j As Integer = 1 To BeeGenome.NoOfMatingDrones
             Select Case via
                 Case Mating.Controlled
                     drons.Add(_ColoniesSelectedForQueenBreeding(Rnd.Next(_ColoniesSelectedForQueenBreeding.Count)).Queen.SonOfMe)
@@ -355,7 +355,7 @@ NextRaj:
                 '########################################################
                 For j As Integer = 0 To Colonies.Count - 1
                     Dim C = Colonies(j)
-                    If C.Queen.Age >= 36 Then
+                    If C.Queen.Age >= BeeGenome.maxAge Then
                         NoOfOuterSwarms += 1
                         C.Queen = C.Queen.DaughterOfMe(time)
                         ' C.Queen is already the new daughter at this point, so sister-brother
@@ -468,7 +468,7 @@ SplitVytvoren:
                 ' The positional bound uses the count after the splits were appended. With 40
                 ' colonies and RateOfWorstQueens 0.25, positions 0 to 9 are requeened, plus any
                 ' queen aged 36 or more.
-                If C.Queen.Age >= 36 Or j < Colonies.Count * RateOfWorstQueens Then
+                If C.Queen.Age >= BeeGenome.maxAge Or j < Colonies.Count * RateOfWorstQueens Then
                     NoOfOuterSplits += 1
                     ' Whenever a breeder exists and RateOfBestQueens is below 1, the new queen is
                     ' a breeder's daughter. The other branches apply only otherwise.

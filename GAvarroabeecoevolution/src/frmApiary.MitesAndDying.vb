@@ -111,8 +111,8 @@ Partial Public Class frmApiary
     End Sub
 
     Public Sub ClearGraphs()
-        ' Allocates 10001 empty slots, discarding any previous lines.
-        ReDim dataLine(10000)
+        ' Allocates NoKroku + 1 empty slots, discarding any previous lines.
+        ReDim dataLine(NoKroku)
 
         'Clear points
         For Each ser In ChartVpravoNahore.Series

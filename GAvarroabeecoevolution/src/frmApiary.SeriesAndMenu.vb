@@ -13,18 +13,18 @@ Partial Public Class frmApiary
     Public sw As StreamWriter
     Public Colonies As New List(Of Colony)
     ''' <summary>
-    ''' The bound 10000 gives 10001 slots, indices 0 to 10000, because Visual Basic array bounds are
-    ''' inclusive.
+    ''' The bound NoKroku gives NoKroku + 1 slots, indices 0 to NoKroku, because Visual Basic array
+    ''' bounds are inclusive.
     ''' </summary>
-    Friend dataLine(10000) As String
+    Friend dataLine(NoKroku) As String
     ''' <summary>
     ''' All these arrays share the bound of dataLine, so one index reaches a matching entry in each.
-    ''' An index above 10000 throws IndexOutOfRangeException.
+    ''' An index above NoKroku throws IndexOutOfRangeException.
     ''' </summary>
-    Dim arrTime(10000) As Date, arrColonies(10000) As Integer, arrMitesAver(10000) As Double, arrLethalNoOfMitesAver(10000) As Double,
-        arrHorTransmissionAver(10000) As Double, arrGroomingAver(10000) As Double, arrNoOfSwarmsAver(10000) As Double,
-        arrDaily_mite_dropAver(10000) As Integer, arrReproductiveRateAver(10000) As Double, arrPathogenityAver(10000) As Double,
-        arrReproductiveCyclesAver(10000) As Double
+    Dim arrTime(NoKroku) As Date, arrColonies(NoKroku) As Integer, arrMitesAver(NoKroku) As Double, arrLethalNoOfMitesAver(NoKroku) As Double,
+        arrHorTransmissionAver(NoKroku) As Double, arrGroomingAver(NoKroku) As Double, arrNoOfSwarmsAver(NoKroku) As Double,
+        arrDaily_mite_dropAver(NoKroku) As Integer, arrReproductiveRateAver(NoKroku) As Double, arrPathogenityAver(NoKroku) As Double,
+        arrReproductiveCyclesAver(NoKroku) As Double
 
     ''' <summary>
     ''' A series name is also its legend text. Several series here share a name, for example two
