@@ -209,6 +209,6 @@ End Class
         If Me Is Nothing Then
             Return Nothing
         End If
-        Return CType(Me.MemberwiseClone(), beeGen)
+        Return Me.MemberwiseClone()
     End Function
 End Class

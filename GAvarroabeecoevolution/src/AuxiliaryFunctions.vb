@@ -316,17 +316,15 @@ Module AuxiliaryFunctions
         Dim CSVName As String = frm.FileImgDirectory.FullName & "\" & frm.shortFileName & ".csv"
         ' Create does nothing when the directory already exists.
         frm.FileImgDirectory.Create()
-        Dim file As String = CSVName
-        If file Is Nothing Then Exit Sub
 
         ' This first writer truncates the file and writes only the comment line. The second writer
         ' appends the header and data after it, in the same code page.
-        Using writer As New IO.StreamWriter(file, False, System.Text.Encoding.GetEncoding(1250))
+        Using writer As New IO.StreamWriter(CSVName, False, System.Text.Encoding.GetEncoding(1250))
 
             writer.WriteLine(frm.txtKomentar.Text)
 
         End Using
-        Using writer As New IO.StreamWriter(file, True, System.Text.Encoding.GetEncoding(1250))
+        Using writer As New IO.StreamWriter(CSVName, True, System.Text.Encoding.GetEncoding(1250))
             writer.WriteLine("Date; colonies; mite generation; Colony generation; died colonies by mites; died colonies by hungry; HorTransmission; grooming; Colony Reproduction; Lethal number of mites; mites per colony; daily mite-drop; mite Reprod. cycles;  Reprod. rate; mite pathogenity")
             For i As Integer = 0 To frm.dataLine.GetLength(0) - 1
 
@@ -343,10 +341,7 @@ Module AuxiliaryFunctions
     Sub RandomizeList(ByRef List1 As List(Of Colony))
         ' first create a new list for the shuffled items
         Dim rIndex As New List(Of Colony) ' created but empty
-        Dim listCount As Integer
         Dim r As Integer
-        ' initialize count of items to be drawn to length of paged collection: listCount
-        listCount = List1.Count
         While List1.Count > 0
             ' pick a random index among the items that are left
             r = (MyMath.Rnd.Next(0, List1.Count))

@@ -316,7 +316,7 @@ Public Class Colony
                 Next
 
                 If Mite.Age + 1 < MyMath.RoundToIntegerRandomly(Mite.ReproductiveCycles) Then
-                    Dim MotherNewCopy As miteGenom = CType(Mite.Clone, miteGenom)
+                    Dim MotherNewCopy As miteGenom = Mite.Clone
                     MotherNewCopy.Age = Mite.Age + 1
                     If MotherNewCopy.ReproductiveCycles > 0 Then
                         NewMites.Add(MotherNewCopy)
@@ -328,7 +328,7 @@ Public Class Colony
                     _MiteDrop += 1
                 End If
                 If Virtul_Mite.Age + 1 < MyMath.RoundToIntegerRandomly(Virtul_Mite.ReproductiveCycles) Then
-                    Dim VirtulNewCopy As miteGenom = CType(Virtul_Mite.Clone, miteGenom)
+                    Dim VirtulNewCopy As miteGenom = Virtul_Mite.Clone
                     VirtulNewCopy.Age = Virtul_Mite.Age + 1
                     If VirtulNewCopy.ReproductiveCycles > 0 Then
                         NewMites.Add(VirtulNewCopy)
@@ -415,9 +415,8 @@ Public Class Colony
         ' Callers only reach this after the brood check, so there is at least one cell. Each mite
         ' goes into a random cell, and only cells holding exactly one mite are returned.
         Dim broodcellsmites(Me._broodcells - 1) As Integer
-        Dim noofmites As Integer = Me.Mites.Count
 
-        For i As Integer = 1 To noofmites
+        For i As Integer = 1 To Me.Mites.Count
             broodcellsmites(MyMath.Rnd.Next(0, broodcellsmites.GetLength(0))) += 1
         Next
 

@@ -32,8 +32,7 @@ Partial Public Class frmApiary
         serLethalNoOfMites_Colony.Points.Clear()
         serDaily_mite_drop_Colony.Points.Clear()
         serHealth_Colony.Points.Clear()
-        Dim ColoniesStart As Integer = 0
-        For i As Integer = ColoniesStart To Colonies.Count - 1
+        For i As Integer = 0 To Colonies.Count - 1
             Dim C = Colonies(i)
             serGrooming_Colony.Points.AddXY(i, C.Grooming)
             If C.HorTransmission > 0 Then serHorTransmission_Colony.Points.AddXY(i, C.HorTransmission)
@@ -313,8 +312,7 @@ Partial Public Class frmApiary
                         Dim newCc As New Colony(1, Me)
                         newCc.CastedSwarms = C.CastedSwarms
                         newCc.Queen = C.Queen.DaughterOfMe(time)
-                        drons = drones1(ColoniesSelectedForQueenBreeding, C.Queen)
-                        newCc.Queen.SemenInSpermatheca = drons
+                        newCc.Queen.SemenInSpermatheca = drones1(ColoniesSelectedForQueenBreeding, C.Queen)
                         newCc.Mites.Clear()
                         ' Afterswarms take their mites from the first swarm newC, not from C, so
                         ' each further afterswarm divides what newC has left.
@@ -361,8 +359,7 @@ NextRaj:
                         ' C.Queen is already the new daughter at this point, so sister-brother
                         ' mating uses her own sons. For swarms, the drones are drawn for the
                         ' mother queen instead.
-                        Dim drons As List(Of BeeGenome) = drones1(ColoniesSelectedForQueenBreeding, C.Queen)
-                        C.Queen.SemenInSpermatheca = drons
+                        C.Queen.SemenInSpermatheca = drones1(ColoniesSelectedForQueenBreeding, C.Queen)
                     End If
                 Next
                 ' NoOfOuterSwarms counts new swarms plus requeened colonies. It only decides
@@ -479,8 +476,7 @@ SplitVytvoren:
                     Else
                         C.Queen = C.Queen.DaughterOfMe(time)
                     End If
-                    Dim drons As List(Of BeeGenome) = drones1(ColoniesSelectedForQueenBreeding, C.Queen)
-                    C.Queen.SemenInSpermatheca = drons
+                    C.Queen.SemenInSpermatheca = drones1(ColoniesSelectedForQueenBreeding, C.Queen)
                 End If
             Next
             If NoOfOuterSplits > 0 Then ColonyGen += 1

@@ -374,8 +374,6 @@ Partial Public Class frmApiary
             'Let them die due to hungry
 #Region "Hungry "
 
-            ' ProbabOfShuttingDown is never read in this routine.
-            Dim ProbabOfShuttingDown As Double = 2
             Dim x As Double = 0
             Dim selectedColony As Integer
 

@@ -231,10 +231,10 @@ Partial Public Class frmApiary
                 Dim txt As TextBox = c
                 AddHandler txt.KeyDown, AddressOf txt_KeyDown
             ElseIf TypeOf (c) Is RadioButton Then
-                Dim rbt As RadioButton = CType(c, RadioButton)
+                Dim rbt As RadioButton = c
                 AddHandler rbt.CheckedChanged, AddressOf rbt_CheckedChanged
             ElseIf TypeOf (c) Is CheckBox Then
-                Dim chb As CheckBox = CType(c, CheckBox)
+                Dim chb As CheckBox = c
                 AddHandler chb.CheckedChanged, AddressOf chb_CheckedChanged
             End If
         Next
@@ -244,10 +244,10 @@ Partial Public Class frmApiary
                 Dim txt As TextBox = c
                 AddHandler txt.KeyDown, AddressOf txt_KeyDown
             ElseIf TypeOf (c) Is RadioButton Then
-                Dim rbt As RadioButton = CType(c, RadioButton)
+                Dim rbt As RadioButton = c
                 AddHandler rbt.CheckedChanged, AddressOf rbt_CheckedChanged
             ElseIf TypeOf (c) Is CheckBox Then
-                Dim chb As CheckBox = CType(c, CheckBox)
+                Dim chb As CheckBox = c
                 AddHandler chb.CheckedChanged, AddressOf chb_CheckedChanged
             End If
         Next
@@ -257,10 +257,10 @@ Partial Public Class frmApiary
                 Dim txt As TextBox = c
                 AddHandler txt.KeyDown, AddressOf txt_KeyDown
             ElseIf TypeOf (c) Is RadioButton Then
-                Dim rbt As RadioButton = CType(c, RadioButton)
+                Dim rbt As RadioButton = c
                 AddHandler rbt.CheckedChanged, AddressOf rbt_CheckedChanged
             ElseIf TypeOf (c) Is CheckBox Then
-                Dim chb As CheckBox = CType(c, CheckBox)
+                Dim chb As CheckBox = c
                 AddHandler chb.CheckedChanged, AddressOf chb_CheckedChanged
             End If
         Next
@@ -273,10 +273,10 @@ Partial Public Class frmApiary
                 Dim txt As TextBox = c
                 AddHandler txt.KeyDown, AddressOf txt_KeyDown
             ElseIf TypeOf (c) Is RadioButton Then
-                Dim rbt As RadioButton = CType(c, RadioButton)
+                Dim rbt As RadioButton = c
                 AddHandler rbt.CheckedChanged, AddressOf rbt_CheckedChanged
             ElseIf TypeOf (c) Is CheckBox Then
-                Dim chb As CheckBox = CType(c, CheckBox)
+                Dim chb As CheckBox = c
                 AddHandler chb.CheckedChanged, AddressOf chb_CheckedChanged
             End If
         Next
@@ -286,10 +286,10 @@ Partial Public Class frmApiary
                 Dim txt As TextBox = c
                 AddHandler txt.KeyDown, AddressOf txt_KeyDown
             ElseIf TypeOf (c) Is RadioButton Then
-                Dim rbt As RadioButton = CType(c, RadioButton)
+                Dim rbt As RadioButton = c
                 AddHandler rbt.CheckedChanged, AddressOf rbt_CheckedChanged
             ElseIf TypeOf (c) Is CheckBox Then
-                Dim chb As CheckBox = CType(c, CheckBox)
+                Dim chb As CheckBox = c
                 AddHandler chb.CheckedChanged, AddressOf chb_CheckedChanged
             End If
         Next
@@ -299,10 +299,10 @@ Partial Public Class frmApiary
                 Dim txt As TextBox = c
                 AddHandler txt.KeyDown, AddressOf txt_KeyDown
             ElseIf TypeOf (c) Is RadioButton Then
-                Dim rbt As RadioButton = CType(c, RadioButton)
+                Dim rbt As RadioButton = c
                 AddHandler rbt.CheckedChanged, AddressOf rbt_CheckedChanged
             ElseIf TypeOf (c) Is CheckBox Then
-                Dim chb As CheckBox = CType(c, CheckBox)
+                Dim chb As CheckBox = c
                 AddHandler chb.CheckedChanged, AddressOf chb_CheckedChanged
             End If
         Next
@@ -312,10 +312,10 @@ Partial Public Class frmApiary
                 Dim txt As TextBox = c
                 AddHandler txt.KeyDown, AddressOf txt_KeyDown
             ElseIf TypeOf (c) Is RadioButton Then
-                Dim rbt As RadioButton = CType(c, RadioButton)
+                Dim rbt As RadioButton = c
                 AddHandler rbt.CheckedChanged, AddressOf rbt_CheckedChanged
             ElseIf TypeOf (c) Is CheckBox Then
-                Dim chb As CheckBox = CType(c, CheckBox)
+                Dim chb As CheckBox = c
                 AddHandler chb.CheckedChanged, AddressOf chb_CheckedChanged
             End If
         Next

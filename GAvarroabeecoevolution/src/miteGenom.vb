@@ -63,7 +63,7 @@ Public Class miteGenom : Implements ICloneable
     ''' The copy keeps the age and the traits and gets a spermatheca list of its own.
     ''' </summary>
     Function Clone() As Object Implements ICloneable.Clone
-        Dim copy As miteGenom = CType(Me.MemberwiseClone(), miteGenom)
+        Dim copy As miteGenom = Me.MemberwiseClone()
         copy.SemenInSpermatheca = New List(Of miteGenom)(SemenInSpermatheca)
         Return copy
     End Function

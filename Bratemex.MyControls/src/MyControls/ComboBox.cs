@@ -204,7 +204,6 @@ namespace Bratemex.MyControls
         public object GetText()
         {
             object functionReturnValue = default(object);
-            Exception ex;
 
             if (this.EntryType == ComboBox.enEntryType.Numeric)
             {
@@ -225,7 +224,6 @@ namespace Bratemex.MyControls
                     catch (Exception e)
                     {
                         ProjectData.SetProjectError(e);
-                        ex = e;
                         functionReturnValue = 0;
                         ProjectData.ClearProjectError();
                     }

@@ -210,7 +210,6 @@ namespace Bratemex.MyControls
         public object GetText()
         {
             object functionReturnValue = default(object);
-            Exception ex;
 
             if (this.EntryType == MyControls.TextBox.enEntryType.Price)
             {
@@ -229,7 +228,6 @@ namespace Bratemex.MyControls
                     catch (Exception e)
                     {
                         ProjectData.SetProjectError(e);
-                        ex = e;
                         functionReturnValue = 0;
                         ProjectData.ClearProjectError();
                     }

@@ -56,7 +56,6 @@ namespace Bratemex.MyControls
         private object GetNodes(object node)
         {
             object functionReturnValue = default(object);
-            Exception ex;
 
             // Collection keys must be unique, so a second node with the same text fails here and
             // is skipped; its children are still visited.
@@ -67,7 +66,6 @@ namespace Bratemex.MyControls
             catch (Exception e)
             {
                 ProjectData.SetProjectError(e);
-                ex = e;
                 ProjectData.ClearProjectError();
             }
 
