@@ -340,15 +340,15 @@ Module AuxiliaryFunctions
     ''' </summary>
     Sub RandomizeList(ByRef List1 As List(Of Colony))
         ' first create a new list for the shuffled items
-        Dim rIndex As New List(Of Colony) ' created but empty
+        Dim shuffledList As New List(Of Colony) ' created but empty
         Dim r As Integer
         While List1.Count > 0
             ' pick a random index among the items that are left
             r = (MyMath.Rnd.Next(0, List1.Count))
-            rIndex.Add(List1(r))
+            shuffledList.Add(List1(r))
             List1.RemoveAt(r)
         End While
-        List1 = rIndex
+        List1 = shuffledList
     End Sub
 
 End Module

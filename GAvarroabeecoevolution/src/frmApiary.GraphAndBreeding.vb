@@ -145,14 +145,14 @@ Partial Public Class frmApiary
         '################################################
         If IsSummer(time.Month) Then
             '################################################
-            If Not d = krokNo Then
-                ' d holds the last step that was added, so a second Graph call in the same step
-                ' does not count its colonies and mites twice.
+            If Not lastKrokNoInSeazon = krokNo Then
+                ' lastKrokNoInSeazon holds the last step that was added, so a second Graph call in
+                ' the same step does not count its colonies and mites twice.
                 sumOfColoniesInSeazon += Colonies.Count
                 sumOfMitesInSeazon += sumMites
             End If
             '################################################
-            d = krokNo
+            lastKrokNoInSeazon = krokNo
             If time.Month = 9 And time.Day <= krok Then
                 '################################################
                 serMitesAverSeazonalTime.Points.AddXY(arrTime(krokNo),
@@ -202,7 +202,7 @@ Partial Public Class frmApiary
         '#################################################
         Me.Refresh()
     End Sub
-    Function drones1(ByVal _ColoniesSelectedForQueenBreeding As List(Of Colony), ByVal _Queen As BeeGenome) As List(Of BeeGenome)
+    Function MatingDrones(ByVal _ColoniesSelectedForQueenBreeding As List(Of Colony), ByVal _Queen As BeeGenome) As List(Of BeeGenome)
         Dim drons As New List(Of BeeGenome)
         ' This is the share of the 10 drones that comes from colonies outside the apiary, in
         ' proportion to their number. With 20 around and 30 in the apiary, 10*20/50 = 4 drones
@@ -238,7 +238,7 @@ Partial Public Class frmApiary
                    ByVal bShareMites As Boolean, _
                    ByVal bClearMites As Boolean)
         ' Swarming and splitting exclude each other. DoSwarming takes no selectBy1 or Mating1: it
-        ' sorts by the form's SelectBy1, and drones1 always reads the form's Mating1.
+        ' sorts by the form's SelectBy1, and MatingDrones always reads the form's Mating1.
         If swarming Then
             DoSwarming(RateOfBestQueens, ColonyGen, bCopyMites, bShareMites, bClearMites)
         Else
@@ -271,7 +271,7 @@ Partial Public Class frmApiary
                 For Each C In Colonies
                     C.CastedSwarms = RoundToIntegerRandomly(C.NoOfSwarms)
                     If C.CastedSwarms < 1 Then GoTo NextRaj
-                    Dim drons As List(Of BeeGenome) = drones1(ColoniesSelectedForQueenBreeding, C.Queen)
+                    Dim drons As List(Of BeeGenome) = MatingDrones(ColoniesSelectedForQueenBreeding, C.Queen)
                     Dim newC As New Colony
                     newC.CastedSwarms = C.CastedSwarms
                     ' The first swarm inherits C's age, and C starts again at age zero.
@@ -312,7 +312,7 @@ Partial Public Class frmApiary
                         Dim newCc As New Colony(1, Me)
                         newCc.CastedSwarms = C.CastedSwarms
                         newCc.Queen = C.Queen.DaughterOfMe(time)
-                        newCc.Queen.SemenInSpermatheca = drones1(ColoniesSelectedForQueenBreeding, C.Queen)
+                        newCc.Queen.SemenInSpermatheca = MatingDrones(ColoniesSelectedForQueenBreeding, C.Queen)
                         newCc.Mites.Clear()
                         ' Afterswarms take their mites from the first swarm newC, not from C, so
                         ' each further afterswarm divides what newC has left.
@@ -359,7 +359,7 @@ NextRaj:
                         ' C.Queen is already the new daughter at this point, so sister-brother
                         ' mating uses her own sons. For swarms, the drones are drawn for the
                         ' mother queen instead.
-                        C.Queen.SemenInSpermatheca = drones1(ColoniesSelectedForQueenBreeding, C.Queen)
+                        C.Queen.SemenInSpermatheca = MatingDrones(ColoniesSelectedForQueenBreeding, C.Queen)
                     End If
                 Next
                 ' NoOfOuterSwarms counts new swarms plus requeened colonies. It only decides
@@ -379,7 +379,7 @@ NextRaj:
             Dim ColoniesSelectedForQueenBreeding As New List(Of Colony)
             Dim NoOfOuterSplits As Integer
             Dim NoOfSplits As Integer
-            Dim brSquens As New List(Of Colony)
+            Dim ColoniesWithWorstQueens As New List(Of Colony)
             ' Splits refill the apiary toward InitialNoOfColonies, but each colony splits at most
             ' once. With 50 initial and 30 left there are 20 splits; with 20 left, only 20. At or
             ' above the initial count nothing happens and ColonyGen does not advance.
@@ -396,7 +396,7 @@ NextRaj:
             ' for example indices 0 to 4 for 20 colonies at 0.25. None of them may be chosen as
             ' mother colony below.
             For i As Double = 0 To Colonies.Count * RateOfWorstQueens - 1
-                brSquens.Add(Colonies(i))
+                ColoniesWithWorstQueens.Add(Colonies(i))
             Next
             '###################################################################
             RandomizeList(ColoniesSelectedForQueenBreeding)
@@ -413,15 +413,15 @@ NextRaj:
                 End If
                 '###################################################################################
                 '###################################################################################
-                Dim drons As List(Of BeeGenome) = drones1(ColoniesSelectedForQueenBreeding, C.Queen)
+                Dim drons As List(Of BeeGenome) = MatingDrones(ColoniesSelectedForQueenBreeding, C.Queen)
                 Dim newColony As New Colony
 
                 Dim motherColony As Colony = C
                 If ColoniesSelectedForQueenBreeding.Count > 0 Then
                     motherColony = ColoniesSelectedForQueenBreeding(Rnd.Next(ColoniesSelectedForQueenBreeding.Count))
                 Else
-                    ''' Mother colony must not come from the pool of worse colonies (brSquens):
-                    Do While brSquens.Contains(motherColony)
+                    ''' Mother colony must not come from the pool of worse colonies (ColoniesWithWorstQueens):
+                    Do While ColoniesWithWorstQueens.Contains(motherColony)
                         motherColony = Colonies(Rnd.Next(Colonies.Count))
                     Loop
                 End If
@@ -476,7 +476,7 @@ SplitVytvoren:
                     Else
                         C.Queen = C.Queen.DaughterOfMe(time)
                     End If
-                    C.Queen.SemenInSpermatheca = drones1(ColoniesSelectedForQueenBreeding, C.Queen)
+                    C.Queen.SemenInSpermatheca = MatingDrones(ColoniesSelectedForQueenBreeding, C.Queen)
                 End If
             Next
             If NoOfOuterSplits > 0 Then ColonyGen += 1

@@ -20,7 +20,7 @@ Partial Public Class frmApiary
         SumOfDiedColoniesDueHungry = 0
         sumOfMitesInSeazon = 0
         sumOfColoniesInSeazon = 0
-        d = -1
+        lastKrokNoInSeazon = -1
         InitialNoOfColonies = txtColoniesCountInitial.Text
         Colonies.Clear()
         For i As Integer = 1 To InitialNoOfColonies

@@ -49,7 +49,7 @@ Partial Public Class frmApiary
     Dim _IsRuning As Boolean = False, _IsSaved As Boolean = True
     Dim sumOfMitesInSeazon As Double = 0
     Dim sumOfColoniesInSeazon As Double = 0
-    Dim d As Integer
+    Dim lastKrokNoInSeazon As Integer
 
 
     Public Sub New()
@@ -395,7 +395,7 @@ Partial Public Class frmApiary
         SaveTask(Me, False)
     End Sub
 
-    Private Sub Save_Click(sender As Object, e As EventArgs) Handles SaveAsToolStripMenuItem.Click
+    Private Sub SaveAs_Click(sender As Object, e As EventArgs) Handles SaveAsToolStripMenuItem.Click
         ' The Boolean passed to SaveTask is the only difference between Save and Save As.
         SaveTask(Me, True)
     End Sub

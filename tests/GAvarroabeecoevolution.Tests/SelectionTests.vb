@@ -105,7 +105,7 @@ Public Class SelectionTests
             Dim around As New BeeGenome()
             around.Gens.Add(New beeGen(5, 0, 1000, 1))
             GetType(frmApiary).GetField("droneAround", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(frm, around)
-            Dim groomings As Func(Of IEnumerable(Of Double)) = Function() frm.drones1(breeders, mated).Select(Function(d) Math.Round(d.Gens(0).Grooming))
+            Dim groomings As Func(Of IEnumerable(Of Double)) = Function() frm.MatingDrones(breeders, mated).Select(Function(d) Math.Round(d.Gens(0).Grooming))
 
             frm.rbMatingControlled.Checked = True
             Assert.Equal(Enumerable.Repeat(3.0, 10), groomings())
@@ -116,7 +116,7 @@ Public Class SelectionTests
             frm.rbMatingOutsideApiary.Checked = True
             frm.txtColoniesAroundNoOf.Text = "3"
             ' 10 drones * 3 colonies around / (2 + 3) colonies come from around, the rest from within.
-            Dim drones As List(Of BeeGenome) = frm.drones1(breeders, mated)
+            Dim drones As List(Of BeeGenome) = frm.MatingDrones(breeders, mated)
             Assert.All(drones.Take(6), Sub(d) Assert.Same(around, d))
             Assert.All(drones.Skip(6), Sub(d) Assert.Contains(Math.Round(d.Gens(0).Grooming), {1.0, 2.0}))
             ' With no colonies around every drone comes from within.
