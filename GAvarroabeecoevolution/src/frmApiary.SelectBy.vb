@@ -5,10 +5,6 @@ Partial Public Class frmApiary
     ''' Selection of parents for reproduction.
     ''' </summary>
     Public Enum SelectBy
-        ''' <summary>
-        ''' Values are explicit; keep each number unchanged so integer conversions keep their
-        ''' meaning.
-        ''' </summary>
         Health = 0
         MiteDrop = 1
         TimeSinceLastTreatment = 2

@@ -412,8 +412,6 @@ Partial Public Class frmApiary
     ''' One handler serves all three swarming options, with sender telling them apart.
     ''' </summary>
     Private Sub rbCopyMitesDuringSwarming_Click(sender As Object, e As EventArgs) Handles rbShareMitesDuringSwarming.Click, rbCopyMitesDuringSwarming.Click, rbClearMitesinSwarms.Click
-        ' sender is typed Object, so this assignment is late-bound and compiles only with Option
-        ' Strict Off.
         sender.checked = True
         ' Clearing the other two by hand keeps exactly one option checked. This holds even if the
         ' buttons sit in different containers, where automatic radio grouping would not link them.

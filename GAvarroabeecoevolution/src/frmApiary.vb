@@ -19,11 +19,7 @@ Partial Public Class frmApiary
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        ' Base cleanup sits in Finally so the form's own handle is released even when disposing
-        ' the component list throws.
         Try
-            ' disposing is False on the finalizer path, where other managed objects must not be
-            ' touched; components stays Nothing when the designer registered no component in it.
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
             End If
@@ -106,11 +102,11 @@ Partial Public Class frmApiary
     Friend WithEvents Label18 As System.Windows.Forms.Label
 
     ''' <summary>
-    ''' Module-level constant, so changing it affects every use in this class at once.
+    ''' The most steps a run records: the bound of dataLine and of the arr* arrays.
     ''' </summary>
     Const NoKroku As Integer = 10000
     ''' <summary>
-    ''' Public, so code outside this form reads this value too and a change here reaches it as well.
+    ''' Days of one step of the run.
     ''' </summary>
     Public Const krok As Integer = 21
 
@@ -125,22 +121,12 @@ Partial Public Class frmApiary
     Dim miteAround As miteGenom
     Dim horTransmissionSumAround As Double
 
-    ''' <summary>
-    ''' A Date field starts at Date.MinValue (midnight, 1 January of year 1) until set.
-    ''' </summary>
     Public time As Date
-    ''' <summary>
-    ''' Starts at 0 until assigned; any division by this value before then divides by zero.
-    ''' </summary>
     Public InitialNoOfColonies As Integer
     Public krokNo As Integer 'pocet kroku od pocatku GA, po kazdem kroku se krokNo zvysi, tedy neni resetovano pri posunu na dalsi generaci
 
 
     Dim NoOfDeadColonies As Integer
-    ''' <summary>
-    ''' The colon puts two separate declarations on one line; each is its own Integer field and
-    ''' starts at 0.
-    ''' </summary>
     Dim DyingColoniesPerKrokDueMites As Integer : Dim SumOfDiedColoniesDueMites As Integer
     Dim DyingColoniesPerKrokDueHungry As Integer : Dim SumOfDiedColoniesDueHungry As Integer
 
@@ -150,10 +136,6 @@ Partial Public Class frmApiary
     Private SelectBy1 As SelectBy
     Private Mating1 As Mating
 
-    ''' <summary>
-    ''' Nothing until a FileInfo is assigned, so members such as FullName must not be read before
-    ''' that.
-    ''' </summary>
     Private _file As FileInfo
 
 
